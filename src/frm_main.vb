@@ -26,6 +26,30 @@ Public Class frm_main
         End If
     End Sub
 
+    Private Sub btnSaveImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveImage.Click
+        If picGraph.Image Is Nothing Then Exit Sub
+
+        Dim folder As String = gAppPath & DEF_GRAPH_IMAGEFILE
+        ComParam.SelectFolderBrowserDialog(Me, folder)
+        ' キャンセル
+        If folder = "" Then Exit Sub
+        SaveGraph(folder)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the graph as a PNG named after the data file into aFolder, unless the user keeps an
+    ''' existing file of that name.
+    ''' </summary>
+    Public Sub SaveGraph(ByVal aFolder As String)
+        Dim fname As String = aFolder & ComParam.Get_File_Name(ComParam.Change_Name(gINPUT_DirPath, "png"))
+        If ComParam.SearchSameFileName(fname) < 0 Then Exit Sub
+
+        ' Image.Save(パス) は Mono では MONO_IOMAP を通らないので、FileStream に書く
+        Using fs As New IO.FileStream(fname, IO.FileMode.Create)
+            picGraph.Image.Save(fs, Imaging.ImageFormat.Png)
+        End Using
+    End Sub
+
     Private Sub btnSetupGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetupGraph.Click
         ShowSetupDialog(New frm_SetupGraph)
     End Sub

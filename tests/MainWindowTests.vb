@@ -37,4 +37,21 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SavesTheGraphAsAPng()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & "/"
+        Directory.CreateDirectory(folder)
+        Try
+            Using frm As frm_main = ShowMain()
+                frm.SaveGraph(folder)
+                Using fs As New FileStream(folder & "sample_1.png", FileMode.Open), img As Image = Image.FromStream(fs)
+                    Assert.Equal(Imaging.ImageFormat.Png, img.RawFormat)
+                    Assert.Equal(Graph(frm).Size, img.Size)
+                End Using
+            End Using
+        Finally
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
+
 End Class
