@@ -62,7 +62,7 @@ Public Class frm_main
         aForm.ShowDialog(Me)
         aForm.Dispose()
         ' OK で閉じた時だけ描き直す
-        If mocComParameter.gForm_OkCancelFlag Then
+        If gForm_OkCancelFlag Then
             DrawGraph()
         End If
     End Sub

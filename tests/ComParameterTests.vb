@@ -29,6 +29,7 @@ Public Class ComParameterTests
             For Each p As Process In {spared, other}
                 If Not p.HasExited Then p.Kill()
             Next
+            File.Delete(Path.Combine(Path.GetTempPath(), SleepName))
         End Try
     End Sub
 
