@@ -203,7 +203,8 @@ Public Class frm_main
             Dim barX As Single = plot.Right + 20 + gGraph_BarOffSetX
             For k As Integer = 0 To CONTOUR_Nc - 1
                 Dim boxY As Single = plot.Top + gGraph_BarOffSetY + (CONTOUR_Nc - 1 - k) * boxH
-                Using pen As New Pen(LevelColor(k)), brush As New SolidBrush(LevelColor(k))
+                Dim col As Color = LevelColor(k)
+                Using pen As New Pen(col), brush As New SolidBrush(col)
                     For Each s As PointF() In ContourSegments(levels(k))
                         g.DrawLine(pen, toPixel(s(0)), toPixel(s(1)))
                     Next

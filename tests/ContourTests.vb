@@ -7,9 +7,10 @@ Public Class ContourTests
         File.Delete(name)
     End Function
 
-    Private Shared Sub SetGrid(ByVal aX() As Double, ByVal aY() As Double, ByVal aD() As Double)
+    ' One cell from (0, 0) to (1, 1) with the values aD at its corners, x varying fastest.
+    Private Shared Sub SetCell(ByVal aD() As Double)
         gDATA_NpX = 2 : gDATA_NpY = 2 : gDATA_MaxCnt = 4
-        gDATA_X = aX : gDATA_Y = aY : gDATA_D = aD
+        gDATA_X = {0, 1, 0, 1} : gDATA_Y = {0, 0, 1, 1} : gDATA_D = aD
     End Sub
 
     <Fact>
@@ -25,7 +26,7 @@ Public Class ContourTests
 
     <Fact>
     Public Sub AFileThatIsNoGridLeavesTheDataAsTheyWere()
-        SetGrid({0, 1, 0, 1}, {0, 0, 1, 1}, {1, 2, 3, 4})
+        SetCell({1, 2, 3, 4})
         Using frm As New frm_main
             ' A word for a number; a single row; five points in rows of two.
             For Each text As String In {"0,0,1" & vbLf & "1,0,two" & vbLf & "0,1,3" & vbLf & "1,1,4",
@@ -40,7 +41,7 @@ Public Class ContourTests
 
     <Fact>
     Public Sub LevelsAndBarLabelsOfFifteenLevels()
-        SetGrid({0, 1, 0, 1}, {0, 0, 1, 1}, {0, 5, 10, 15})
+        SetCell({0, 5, 10, 15})
         CONTOUR_Nc = 15
         Using frm As New frm_main
             Assert.Equal(Enumerable.Range(0, 15).Select(Function(k) k & ".500"),
@@ -51,7 +52,7 @@ Public Class ContourTests
     <Fact>
     Public Sub ACellCrossedByALevelGivesTheInterpolatedSegment()
         ' Bottom edge 0 to 4, top edge 8 to 0 from right to left: level 2 cuts them at x = 0.5 and x = 0.25.
-        SetGrid({0, 1, 0, 1}, {0, 0, 1, 1}, {0, 4, 0, 8})
+        SetCell({0, 4, 0, 8})
         Using frm As New frm_main
             Dim segs As List(Of PointF()) = frm.ContourSegments(2)
             Assert.Single(segs)
