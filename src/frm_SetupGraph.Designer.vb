@@ -40,7 +40,7 @@ Partial Class frm_SetupGraph
         Me.Label2 = New System.Windows.Forms.Label()
         Me.LevelOffsetX = New System.Windows.Forms.NumericUpDown()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.numLavelWith = New System.Windows.Forms.NumericUpDown()
+        Me.numLabelWidth = New System.Windows.Forms.NumericUpDown()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.button1 = New System.Windows.Forms.Button()
         Me.button2 = New System.Windows.Forms.Button()
@@ -50,7 +50,7 @@ Partial Class frm_SetupGraph
         Me.groupBox4.SuspendLayout()
         CType(Me.LevelOffsetY, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LevelOffsetX, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.numLavelWith, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numLabelWidth, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'groupBox1
@@ -179,7 +179,7 @@ Partial Class frm_SetupGraph
         Me.groupBox4.Controls.Add(Me.Label2)
         Me.groupBox4.Controls.Add(Me.LevelOffsetX)
         Me.groupBox4.Controls.Add(Me.Label3)
-        Me.groupBox4.Controls.Add(Me.numLavelWith)
+        Me.groupBox4.Controls.Add(Me.numLabelWidth)
         Me.groupBox4.Controls.Add(Me.Label1)
         Me.groupBox4.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.groupBox4.Location = New System.Drawing.Point(4, 159)
@@ -227,15 +227,15 @@ Partial Class frm_SetupGraph
         Me.Label3.TabIndex = 40
         Me.Label3.Text = "X軸タイトル表示位置オフセット値："
         '
-        'numLavelWith
+        'numLabelWidth
         '
-        Me.numLavelWith.Location = New System.Drawing.Point(195, 22)
-        Me.numLavelWith.Maximum = New Decimal(New Integer() {50, 0, 0, 0})
-        Me.numLavelWith.Minimum = New Decimal(New Integer() {5, 0, 0, 0})
-        Me.numLavelWith.Name = "numLavelWith"
-        Me.numLavelWith.Size = New System.Drawing.Size(42, 19)
-        Me.numLavelWith.TabIndex = 39
-        Me.numLavelWith.Value = New Decimal(New Integer() {5, 0, 0, 0})
+        Me.numLabelWidth.Location = New System.Drawing.Point(195, 22)
+        Me.numLabelWidth.Maximum = New Decimal(New Integer() {50, 0, 0, 0})
+        Me.numLabelWidth.Minimum = New Decimal(New Integer() {5, 0, 0, 0})
+        Me.numLabelWidth.Name = "numLabelWidth"
+        Me.numLabelWidth.Size = New System.Drawing.Size(42, 19)
+        Me.numLabelWidth.TabIndex = 39
+        Me.numLabelWidth.Value = New Decimal(New Integer() {5, 0, 0, 0})
         '
         'Label1
         '
@@ -290,7 +290,7 @@ Partial Class frm_SetupGraph
         Me.groupBox4.PerformLayout()
         CType(Me.LevelOffsetY, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LevelOffsetX, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.numLavelWith, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numLabelWidth, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
@@ -307,7 +307,7 @@ Partial Class frm_SetupGraph
     Private WithEvents label20 As System.Windows.Forms.Label
     Private WithEvents groupBox2 As System.Windows.Forms.GroupBox
     Private WithEvents groupBox4 As System.Windows.Forms.GroupBox
-    Private WithEvents numLavelWith As System.Windows.Forms.NumericUpDown
+    Private WithEvents numLabelWidth As System.Windows.Forms.NumericUpDown
     Private WithEvents Label1 As System.Windows.Forms.Label
     Private WithEvents LevelOffsetY As System.Windows.Forms.NumericUpDown
     Private WithEvents Label2 As System.Windows.Forms.Label

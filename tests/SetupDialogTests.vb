@@ -30,7 +30,7 @@ Public Class SetupDialogTests
         Find(Of TextBox)(frm, "txtYAxisTitle").Text = "Y A"
         Find(Of NumericUpDown)(frm, "XOffsetX").Value = 11
         Find(Of NumericUpDown)(frm, "YOffsetY").Value = -12
-        Find(Of NumericUpDown)(frm, "numLavelWith").Value = 40
+        Find(Of NumericUpDown)(frm, "numLabelWidth").Value = 40
         Find(Of NumericUpDown)(frm, "LevelOffsetX").Value = 13
         Find(Of NumericUpDown)(frm, "LevelOffsetY").Value = -14
         Find(Of Button)(frm, aButton).PerformClick()
