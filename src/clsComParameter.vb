@@ -41,8 +41,8 @@ Public Module mocComParameter
     Public gDATA_D() As Double
 
     Public gGraph_Title1 As String = "Contour plot"
-    Public gGraphContrast_XAxisTitle As String = "x-axis"
-    Public gGraphContrast_YAxisTitle As String = "y-axis"
+    Public gGraph_XAxisTitle As String = "x-axis"
+    Public gGraph_YAxisTitle As String = "y-axis"
     Public gGraphXAxis_LabelOffset As Single = 0
     Public gGraphYAxis_LabelOffset As Single = 0
      

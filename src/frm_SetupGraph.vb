@@ -9,8 +9,8 @@ Public Class frm_SetupGraph
         Me.WindowState = FormWindowState.Normal
 
         Me.txtGraphTitle1.Text = mocComParameter.gGraph_Title1.Trim()
-        Me.txtXAxisTitle.Text = mocComParameter.gGraphContrast_XAxisTitle.Trim()
-        Me.txtYAxisTitle.Text = mocComParameter.gGraphContrast_YAxisTitle.Trim()
+        Me.txtXAxisTitle.Text = mocComParameter.gGraph_XAxisTitle.Trim()
+        Me.txtYAxisTitle.Text = mocComParameter.gGraph_YAxisTitle.Trim()
         'ラベル、軸タイトル文字位置のオフセット値
         Me.XOffsetX.Value = CInt(mocComParameter.gGraphXAxis_LabelOffset)
         Me.YOffsetY.Value = CInt(mocComParameter.gGraphYAxis_LabelOffset)
@@ -33,8 +33,8 @@ Public Class frm_SetupGraph
     Private Sub button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button1.Click
         Try
             mocComParameter.gGraph_Title1 = Me.txtGraphTitle1.Text.Trim()
-            mocComParameter.gGraphContrast_XAxisTitle = Me.txtXAxisTitle.Text.Trim()
-            mocComParameter.gGraphContrast_YAxisTitle = Me.txtYAxisTitle.Text.Trim()
+            mocComParameter.gGraph_XAxisTitle = Me.txtXAxisTitle.Text.Trim()
+            mocComParameter.gGraph_YAxisTitle = Me.txtYAxisTitle.Text.Trim()
             'ラベル、軸タイトル文字位置のオフセット値
             mocComParameter.gGraphXAxis_LabelOffset = Convert.ToInt32(Me.XOffsetX.Value)
             mocComParameter.gGraphYAxis_LabelOffset = Convert.ToInt32(Me.YOffsetY.Value)

@@ -192,10 +192,10 @@ Public Class frm_main
             g.DrawString(yMax.ToString(), Me.Font, Brushes.Black, plot.Left - 4, plot.Top, right)
 
             '軸タイトル(オフセット分だけ外へ)
-            g.DrawString(gGraphContrast_XAxisTitle, Me.Font, Brushes.Black, plot.Left + plot.Width / 2.0F, plot.Bottom + 30 + gGraphXAxis_LabelOffset, center)
+            g.DrawString(gGraph_XAxisTitle, Me.Font, Brushes.Black, plot.Left + plot.Width / 2.0F, plot.Bottom + 30 + gGraphXAxis_LabelOffset, center)
             g.TranslateTransform(plot.Left - 40 - gGraphYAxis_LabelOffset, plot.Top + plot.Height / 2.0F)
             g.RotateTransform(-90)
-            g.DrawString(gGraphContrast_YAxisTitle, Me.Font, Brushes.Black, 0, 0, center)
+            g.DrawString(gGraph_YAxisTitle, Me.Font, Brushes.Black, 0, 0, center)
             g.ResetTransform()
 
             '等高線とカラーバー(最高レベルが上)

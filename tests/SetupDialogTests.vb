@@ -18,7 +18,7 @@ Public Class SetupDialogTests
     End Sub
 
     Private Shared Function GraphSettings() As Object()
-        Return New Object() {gGraph_Title1, gGraphContrast_XAxisTitle, gGraphContrast_YAxisTitle, gGraphXAxis_LabelOffset,
+        Return New Object() {gGraph_Title1, gGraph_XAxisTitle, gGraph_YAxisTitle, gGraphXAxis_LabelOffset,
                              gGraphYAxis_LabelOffset, gGraph_BarWidth, gGraph_BarOffSetX, gGraph_BarOffSetY}
     End Function
 
