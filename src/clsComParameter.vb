@@ -189,9 +189,9 @@ Public Class clsComParameter
 
         If System.IO.File.Exists(aPath) Then
             ' Returns the string "1" or "0", not a Boolean.
-            Chk_File_True = CStr(1)
+            Chk_File_True = "1"
         Else
-            Chk_File_True = CStr(0)
+            Chk_File_True = "0"
         End If
 
     End Function

@@ -15,7 +15,7 @@ Public Class frm_SetupGraph
         Me.XOffsetX.Value = CInt(mocComParameter.gGraphXAxis_LabelOffset)
         Me.YOffsetY.Value = CInt(mocComParameter.gGraphYAxis_LabelOffset)
         'Bar(等高線ラベル)幅
-        Me.numLabelWidth.Value = CDec(mocComParameter.gGraph_BarWidth)
+        Me.numLabelWidth.Value = mocComParameter.gGraph_BarWidth
         ' These offsets must lie within -100 to 100, and the width above within 5 to 50, or
         ' setting Value throws.
         Me.LevelOffsetX.Value = CInt(mocComParameter.gGraph_BarOffSetX)  'Bar(等高線ラベル)の位置変更：横
