@@ -202,14 +202,12 @@ Public Class clsComParameter
     Function ShowProcessList(ByVal aProcName As String) As Integer
         Dim List As Process()
         Dim P As Process
-        Dim Cnt As Integer
 
         List = Process.GetProcesses
         On Error GoTo E_Exit
 
         ShowProcessList = 0
 
-        Cnt = 0
         For Each P In List
             If P.ProcessName = aProcName Then
                 '' 既にプロセスがある場合は取消
@@ -230,14 +228,12 @@ E_Exit:
     Function KillProcessList(ByVal aProcName As String, ByVal aPid As Integer) As Integer
         Dim List As Process()
         Dim P As Process
-        Dim Cnt As Integer
 
         List = Process.GetProcesses
         On Error GoTo E_Exit
 
         KillProcessList = 0
 
-        Cnt = 0
         For Each P In List
             ' Skips aPid so the calling process is not ended along with the others.
             If P.ProcessName = aProcName And P.Id <> aPid Then
